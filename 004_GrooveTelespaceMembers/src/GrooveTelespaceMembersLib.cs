@@ -358,6 +358,49 @@ namespace GrooveTelespaceMembers {
             }
         }
         
+                event IGrooveTelespaceMembersListener_OnMemberAddedEventHandler IGrooveTelespaceMembersListener_Event.OnMemberAdded {
+            add { this.add_OnMemberAdded(value); }
+            remove { this.remove_OnMemberAdded(value); }
+        }
+                event IGrooveTelespaceMembersListener_OnMemberContactChangedEventHandler IGrooveTelespaceMembersListener_Event.OnMemberContactChanged {
+            add { this.add_OnMemberContactChanged(value); }
+            remove { this.remove_OnMemberContactChanged(value); }
+        }
+                event IGrooveTelespaceMembersListener_OnMemberMarkedAsDeletedEventHandler IGrooveTelespaceMembersListener_Event.OnMemberMarkedAsDeleted {
+            add { this.add_OnMemberMarkedAsDeleted(value); }
+            remove { this.remove_OnMemberMarkedAsDeleted(value); }
+        }
+                event IGrooveTelespaceMembersListener_OnMemberUnmarkedAsDeletedEventHandler IGrooveTelespaceMembersListener_Event.OnMemberUnmarkedAsDeleted {
+            add { this.add_OnMemberUnmarkedAsDeleted(value); }
+            remove { this.remove_OnMemberUnmarkedAsDeleted(value); }
+        }
+                event IGrooveTelespaceMembersListener_OnMemberDeletedEventHandler IGrooveTelespaceMembersListener_Event.OnMemberDeleted {
+            add { this.add_OnMemberDeleted(value); }
+            remove { this.remove_OnMemberDeleted(value); }
+        }
+        /// <summary>
+        /// The cleanup that Dispose runs: unadvises every sink still in the list and releases the
+        /// connection point. Like a finalizer, it lets no exception out.
+        /// </summary>
+        public void Finalize() {
+            try {
+                System.Threading.Monitor.Enter(this);
+                if ((this.m_ConnectionPoint != null)) {
+                    int eventSinkCount = this.m_aEventSinkHelpers.Count;
+                    for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
+                        IGrooveTelespaceMembersListener_SinkHelper eventSink = ((IGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
+                        this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception) {
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
+        }
+        
         /// <summary>
         /// The cast throws InvalidCastException when the object does not implement
         /// IConnectionPointContainer. Nothing is connected until the first add.
@@ -682,6 +725,49 @@ namespace GrooveTelespaceMembers {
                         }
                     }
                 }
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
+        }
+        
+                event DGrooveTelespaceMembersListener_OnMemberAddedEventHandler DGrooveTelespaceMembersListener_Event.OnMemberAdded {
+            add { this.add_OnMemberAdded(value); }
+            remove { this.remove_OnMemberAdded(value); }
+        }
+                event DGrooveTelespaceMembersListener_OnMemberContactChangedEventHandler DGrooveTelespaceMembersListener_Event.OnMemberContactChanged {
+            add { this.add_OnMemberContactChanged(value); }
+            remove { this.remove_OnMemberContactChanged(value); }
+        }
+                event DGrooveTelespaceMembersListener_OnMemberMarkedAsDeletedEventHandler DGrooveTelespaceMembersListener_Event.OnMemberMarkedAsDeleted {
+            add { this.add_OnMemberMarkedAsDeleted(value); }
+            remove { this.remove_OnMemberMarkedAsDeleted(value); }
+        }
+                event DGrooveTelespaceMembersListener_OnMemberUnmarkedAsDeletedEventHandler DGrooveTelespaceMembersListener_Event.OnMemberUnmarkedAsDeleted {
+            add { this.add_OnMemberUnmarkedAsDeleted(value); }
+            remove { this.remove_OnMemberUnmarkedAsDeleted(value); }
+        }
+                event DGrooveTelespaceMembersListener_OnMemberDeletedEventHandler DGrooveTelespaceMembersListener_Event.OnMemberDeleted {
+            add { this.add_OnMemberDeleted(value); }
+            remove { this.remove_OnMemberDeleted(value); }
+        }
+        /// <summary>
+        /// The cleanup that Dispose runs: unadvises every sink still in the list and releases the
+        /// connection point. Like a finalizer, it lets no exception out.
+        /// </summary>
+        public void Finalize() {
+            try {
+                System.Threading.Monitor.Enter(this);
+                if ((this.m_ConnectionPoint != null)) {
+                    int eventSinkCount = this.m_aEventSinkHelpers.Count;
+                    for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
+                        DGrooveTelespaceMembersListener_SinkHelper eventSink = ((DGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
+                        this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception) {
             }
             finally {
                 System.Threading.Monitor.Exit(this);
