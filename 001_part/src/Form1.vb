@@ -407,15 +407,15 @@ Public Class Form1
         If OperationCombo.SelectedIndex = 0 Then
             Select Case AddUnitCombo.SelectedIndex
                 Case 3
-                    ResultDatePicker.Value = DateAdd(DateInterval.Day, AmountBox.Text, BaseDatePicker.Value)
+                    ResultDatePicker.Value = DateAdd(DateInterval.Day, CDbl(AmountBox.Text), BaseDatePicker.Value)
                 Case 2
-                    ResultDatePicker.Value = DateAdd(DateInterval.Month, AmountBox.Text, BaseDatePicker.Value)
+                    ResultDatePicker.Value = DateAdd(DateInterval.Month, CDbl(AmountBox.Text), BaseDatePicker.Value)
                 Case 0
-                    ResultDatePicker.Value = DateAdd(DateInterval.Year, AmountBox.Text, BaseDatePicker.Value)
+                    ResultDatePicker.Value = DateAdd(DateInterval.Year, CDbl(AmountBox.Text), BaseDatePicker.Value)
                 Case 4
-                    ResultDatePicker.Value = DateAdd(DateInterval.WeekOfYear, AmountBox.Text, BaseDatePicker.Value)
+                    ResultDatePicker.Value = DateAdd(DateInterval.WeekOfYear, CDbl(AmountBox.Text), BaseDatePicker.Value)
                 Case 1
-                    ResultDatePicker.Value = DateAdd(DateInterval.Quarter, AmountBox.Text, BaseDatePicker.Value)
+                    ResultDatePicker.Value = DateAdd(DateInterval.Quarter, CDbl(AmountBox.Text), BaseDatePicker.Value)
                 Case Else
 
             End Select

@@ -257,6 +257,6 @@ Public Class MDIParent1
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        b1.Show()
+        LoanCalculatorForm.Show()
     End Sub
 End Class
