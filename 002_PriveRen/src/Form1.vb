@@ -373,7 +373,7 @@ Partial Public Class Form1
             Next
         Next
         resources.ApplyResources(GroupBox1, GroupBox1.Name)
-        For Each ctrl As Control In ComboBox1.Controls
+        For Each ctrl As Control In GroupBox1.Controls
             resources.ApplyResources(ctrl, ctrl.Name)
         Next
         ' The form itself is done last under the designer key "$this", as InitializeComponent
