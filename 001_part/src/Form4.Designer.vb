@@ -317,7 +317,7 @@ Partial Class Form4
         '
         Me.LengthToCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.LengthToCombo.FormattingEnabled = True
-        Me.LengthToCombo.Items.AddRange(New Object() {"公里(km)", "米(m)", "分米(dm)", "厘米(cm)", "里", "丈", "尺", "寸", "分", "厘", "海里(nmi)", "英寻", "英里", "弗隆(fur)", "码(yd)", "英尺(ft)", "英寸(in)", "毫米(mm)", "微米(um)"})
+        Me.LengthToCombo.Items.AddRange(New Object() {"公里(km)", "毫米(mm)", "尺", "海里(nmi)", "码(yd)", "米(m)", "微米(um)", "寸", "英寻", "分米(dm)", "里", "分", "英里", "英寸(in)", "厘米(cm)", "丈", "厘", "弗隆(fur)", "英尺(ft)"})
         Me.LengthToCombo.Location = New System.Drawing.Point(330, 31)
         Me.LengthToCombo.Name = "LengthToCombo"
         Me.LengthToCombo.Size = New System.Drawing.Size(112, 20)
@@ -351,7 +351,7 @@ Partial Class Form4
         '
         Me.LengthFromCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.LengthFromCombo.FormattingEnabled = True
-        Me.LengthFromCombo.Items.AddRange(New Object() {"公里(km)", "米(m)", "分米(dm)", "厘米(cm)", "里", "丈", "尺", "寸", "分", "厘", "海里(nmi)", "英寻", "英里", "弗隆(fur)", "码(yd)", "英尺(ft)", "英寸(in)", "毫米(mm)", "微米(um)"})
+        Me.LengthFromCombo.Items.AddRange(New Object() {"公里(km)", "毫米(mm)", "尺", "海里(nmi)", "码(yd)", "米(m)", "微米(um)", "寸", "英寻", "分米(dm)", "里", "分", "英里", "英寸(in)", "厘米(cm)", "丈", "厘", "弗隆(fur)", "英尺(ft)"})
         Me.LengthFromCombo.Location = New System.Drawing.Point(330, 3)
         Me.LengthFromCombo.Name = "LengthFromCombo"
         Me.LengthFromCombo.Size = New System.Drawing.Size(112, 20)

@@ -3,7 +3,9 @@ Imports VistaControls.Dwm
 
 ''' <summary>
 ''' Unit conversion window. Each tab has its own input box, output box and a pair of From/To lists.
-''' Typing or changing either list recomputes the output as input × From factor ÷ To factor.
+''' Typing or changing either list recomputes the output. Length, area and time factors count the unit
+''' per metre, square metre or year, so the output is input × To factor ÷ From factor; capacity
+''' factors count bytes per unit, so there it is input × From factor ÷ To factor.
 ''' </summary>
 Public Class Form4
 
@@ -24,7 +26,7 @@ Public Class Form4
         ' item at that position in LengthFromCombo.Items, so reordering the designer list changes
         ' which factor applies. No item is selected at start, so SelectedIndex is -1, no case
         ' matches and this step leaves the value unchanged.
-        Select Case LengthFromCombo.SelectedIndex
+        Select Case LengthToCombo.SelectedIndex
             Case 0
                 xy *= 0.001
             Case 9
@@ -64,9 +66,9 @@ Public Class Form4
             Case 18
                 xy *= 3.2808399
         End Select
-        ' Divides by the same table the From step multiplied by. The same unit on both sides
+        ' Divides by the same table the To step multiplied by. The same unit on both sides
         ' therefore returns the input unchanged.
-        Select Case LengthToCombo.SelectedIndex
+        Select Case LengthFromCombo.SelectedIndex
             Case 0
 
                 xy /= 0.001
@@ -118,7 +120,7 @@ Public Class Form4
     Private Sub LengthFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LengthFromCombo.SelectedIndexChanged
         On Error Resume Next
         Dim xy As Object = CInt(LengthInput.Text)
-        Select Case LengthFromCombo.SelectedIndex
+        Select Case LengthToCombo.SelectedIndex
             Case 0
                 xy *= 0.001
             Case 9
@@ -158,7 +160,7 @@ Public Class Form4
             Case 18
                 xy *= 3.2808399
         End Select
-        Select Case LengthToCombo.SelectedIndex
+        Select Case LengthFromCombo.SelectedIndex
             Case 0
 
                 xy /= 0.001
@@ -208,7 +210,7 @@ Public Class Form4
     Private Sub LengthToCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LengthToCombo.SelectedIndexChanged
         On Error Resume Next
         Dim xy As Object = CInt(LengthInput.Text)
-        Select Case LengthFromCombo.SelectedIndex
+        Select Case LengthToCombo.SelectedIndex
             Case 0
                 xy *= 0.001
             Case 9
@@ -248,7 +250,7 @@ Public Class Form4
             Case 18
                 xy *= 3.2808399
         End Select
-        Select Case LengthToCombo.SelectedIndex
+        Select Case LengthFromCombo.SelectedIndex
             Case 0
 
                 xy /= 0.001
@@ -297,7 +299,7 @@ Public Class Form4
         ' copies must stay identical. Indexes follow the order of AreaFromCombo.Items.
         On Error Resume Next
         Dim xy As Object = CInt(AreaInput.Text)
-        Select Case AreaFromCombo.SelectedIndex
+        Select Case AreaToCombo.SelectedIndex
             Case 0
                 ' Index 0 and index 3 differ by a factor of one million (0.000001 against 1).
                 ' Index 3 is the factor-1 entry that the other area factors are scaled against.
@@ -327,7 +329,7 @@ Public Class Form4
             Case 12
                 xy *= 1550.0031
         End Select
-        Select Case AreaToCombo.SelectedIndex
+        Select Case AreaFromCombo.SelectedIndex
             Case 0
                 xy /= 0.000001
             Case 1
@@ -361,7 +363,7 @@ Public Class Form4
     Private Sub AreaFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles AreaFromCombo.SelectedIndexChanged
         On Error Resume Next
         Dim xy As Object = CInt(AreaInput.Text)
-        Select Case AreaFromCombo.SelectedIndex
+        Select Case AreaToCombo.SelectedIndex
             Case 0
                 xy *= 0.000001
             Case 1
@@ -389,7 +391,7 @@ Public Class Form4
             Case 12
                 xy *= 1550.0031
         End Select
-        Select Case AreaToCombo.SelectedIndex
+        Select Case AreaFromCombo.SelectedIndex
             Case 0
                 xy /= 0.000001
             Case 1
@@ -423,7 +425,7 @@ Public Class Form4
     Private Sub AreaToCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles AreaToCombo.SelectedIndexChanged
         On Error Resume Next
         Dim xy As Object = CInt(AreaInput.Text)
-        Select Case AreaFromCombo.SelectedIndex
+        Select Case AreaToCombo.SelectedIndex
             Case 0
                 xy *= 0.000001
             Case 1
@@ -451,7 +453,7 @@ Public Class Form4
             Case 12
                 xy *= 1550.0031
         End Select
-        Select Case AreaToCombo.SelectedIndex
+        Select Case AreaFromCombo.SelectedIndex
             Case 0
                 xy /= 0.000001
             Case 1
@@ -487,9 +489,9 @@ Public Class Form4
         ' time factor table. Indexes follow the order of TimeFromCombo.Items.
         On Error Resume Next
         Dim xy As Object = CInt(TimeInput.Text)
-        Select Case TimeFromCombo.SelectedIndex
+        Select Case TimeToCombo.SelectedIndex
             Case 0
-                xy *= 0.001
+                xy *= 0.01
             Case 1
                 xy *= 0.1
             Case 2
@@ -513,11 +515,11 @@ Public Class Form4
             Case 9
                 xy *= 31579200
             Case 10
-                xy *= 3157920000
+                xy *= 31579200000
         End Select
-        Select Case TimeToCombo.SelectedIndex
+        Select Case TimeFromCombo.SelectedIndex
             Case 0
-                xy /= 0.001
+                xy /= 0.01
             Case 1
                 xy /= 0.1
             Case 2
@@ -537,7 +539,7 @@ Public Class Form4
             Case 9
                 xy /= 31579200
             Case 10
-                xy /= 3157920000
+                xy /= 31579200000
         End Select
         TimeOutput.Text = xy
     End Sub
@@ -545,9 +547,9 @@ Public Class Form4
     Private Sub TimeFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TimeFromCombo.SelectedIndexChanged
         On Error Resume Next
         Dim xy As Object = CInt(TimeInput.Text)
-        Select Case TimeFromCombo.SelectedIndex
+        Select Case TimeToCombo.SelectedIndex
             Case 0
-                xy *= 0.001
+                xy *= 0.01
             Case 1
                 xy *= 0.1
             Case 2
@@ -567,11 +569,11 @@ Public Class Form4
             Case 9
                 xy *= 31579200
             Case 10
-                xy *= 3157920000
+                xy *= 31579200000
         End Select
-        Select Case TimeToCombo.SelectedIndex
+        Select Case TimeFromCombo.SelectedIndex
             Case 0
-                xy /= 0.001
+                xy /= 0.01
             Case 1
                 xy /= 0.1
             Case 2
@@ -591,7 +593,7 @@ Public Class Form4
             Case 9
                 xy /= 31579200
             Case 10
-                xy /= 3157920000
+                xy /= 31579200000
         End Select
         TimeOutput.Text = xy
     End Sub
@@ -599,9 +601,9 @@ Public Class Form4
     Private Sub TimeInput_TextChanged(sender As Object, e As EventArgs) Handles TimeInput.TextChanged
         On Error Resume Next
         Dim xy As Object = CInt(TimeInput.Text)
-        Select Case TimeFromCombo.SelectedIndex
+        Select Case TimeToCombo.SelectedIndex
             Case 0
-                xy *= 0.001
+                xy *= 0.01
             Case 1
                 xy *= 0.1
             Case 2
@@ -621,11 +623,11 @@ Public Class Form4
             Case 9
                 xy *= 31579200
             Case 10
-                xy *= 3157920000
+                xy *= 31579200000
         End Select
-        Select Case TimeToCombo.SelectedIndex
+        Select Case TimeFromCombo.SelectedIndex
             Case 0
-                xy /= 0.001
+                xy /= 0.01
             Case 1
                 xy /= 0.1
             Case 2
@@ -645,7 +647,7 @@ Public Class Form4
             Case 9
                 xy /= 31579200
             Case 10
-                xy /= 3157920000
+                xy /= 31579200000
         End Select
         TimeOutput.Text = xy
     End Sub
