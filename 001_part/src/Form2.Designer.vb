@@ -102,7 +102,7 @@ Partial Class Form2
         '
         'ResultBox
         '
-        Me.ResultBox.Font = New System.Drawing.Font("微软雅黑", 14.0!)
+        Me.ResultBox.Font = New System.Drawing.Font("微软雅黑", 12.0!)
         Me.ResultBox.Location = New System.Drawing.Point(10, 162)
         Me.ResultBox.Name = "ResultBox"
         Me.ResultBox.Size = New System.Drawing.Size(378, 32)
