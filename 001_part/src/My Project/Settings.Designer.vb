@@ -12,14 +12,6 @@ Namespace My
             End If
         End Sub
 
-        ' Mono saves a setting that was only read, never set, as an empty value; setting each one
-        ' to its own value before saving makes it save the value.
-        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
-            For Each value As Global.System.Configuration.SettingsPropertyValue In PropertyValues
-                value.PropertyValue = value.PropertyValue
-            Next
-        End Sub
-
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 If Not addedHandler Then
