@@ -246,7 +246,7 @@ Public Class ClientTests
         form.CheckBox1.Checked = False
         Assert.False(settings.Autologin)
         form.ComboBox1.SelectedIndex = 1
-        Assert.Equal({"Home", "Settings", "Sign in automatically", "Log out", "Loading..."},
+        Assert.Equal({"Home", "Settings", "Auto sign-in", "Log out", "Loading..."},
                      {form.Label10.Text, form.GroupBox1.Text, form.CheckBox1.Text, form.Button3.Text, form.getrec("Loading")})
         ClickOn(form.Label14)
         Assert.Equal(215, form.Height)
