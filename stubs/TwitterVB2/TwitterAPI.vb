@@ -106,13 +106,13 @@ Public Class TwitterAPI
 
     ''' <summary>Posts a status as the signed-in account.</summary>
     Public Function Update(ByVal text As String) As TwitterStatus
-        Dim posted As Store.Status = Nothing
+        Dim posted As TwitterStatus = Nothing
         Change(Sub(data, myself)
-                   posted = New Store.Status With {.Id = data.NewId(), .UserId = myself.Id, .Text = text, .Source = "web", .CreatedAt = Date.Now}
-                   data.Statuses.Add(posted)
+                   Dim status As New Store.Status With {.Id = data.NewId(), .UserId = myself.Id, .Text = text, .Source = "web", .CreatedAt = Date.Now}
+                   data.Statuses.Add(status)
+                   posted = data.ToStatus(status, myself)
                End Sub)
-        Dim after As Store = Store.Load()
-        Return after.ToStatus(posted, Current(after))
+        Return posted
     End Function
 
     ''' <summary>Sends a message to the account with that id or screen name.</summary>

@@ -40,7 +40,6 @@ Namespace TaskDialog
         Public Property Title As String
         Public Property Content As String
         Public Property CommonButtons As TaskDialogButton
-        Public Property MainIcon As TaskDialogIcon
         Public Property CustomButtons As CustomButton()
         Public Property UseCommandLinks As Boolean
 
@@ -49,7 +48,6 @@ Namespace TaskDialog
             Me.Title = title
             Me.Content = content
             Me.CommonButtons = commonButtons
-            MainIcon = icon
         End Sub
 
         Public Shared Function Show(ByVal instruction As String, ByVal title As String, ByVal content As String, ByVal commonButtons As TaskDialogButton, ByVal icon As TaskDialogIcon) As Results
