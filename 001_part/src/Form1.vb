@@ -38,7 +38,7 @@ Public Class Form1
     End Sub
     ''' <summary>
     ''' Converts a Gregorian date to a lunar year, month and day string with the weekday appended.
-    ''' Dates must fall inside the years covered by nlry, counted from 1921. Otherwise nlry or rz is
+    ''' Dates must fall inside the lunar years 1921 to 2099 that nlry covers. Otherwise nlry or rz is
     ''' indexed out of range.
     ''' </summary>
     Private Function get_nl(ByVal curTime As Date) As String
@@ -48,7 +48,7 @@ Public Class Form1
         Dim wd As Object, nl As Object
         ' Index 0 of ry2, rz and yf is a filler, because Weekday, lunar month and lunar day all
         ' start at 1.
-        Dim ry2(7), zwrq(11), nlry(99), gan(9), zhi(11), s(11), rz(30), yf(12)
+        Dim ry2(7), zwrq(11), nlry(178), gan(9), zhi(11), s(11), rz(30), yf(12)
         ry2(0) = "   *   "
         ry2(1) = "星期日"
         ry2(2) = "星期一"
@@ -251,6 +251,85 @@ Public Class Form1
         nlry(97) = 1323
         nlry(98) = 2707
         nlry(99) = 265877
+        nlry(100) = 1706
+        nlry(101) = 2773
+        nlry(102) = 133557
+        nlry(103) = 1206
+        nlry(104) = 398510
+        nlry(105) = 2638
+        nlry(106) = 3366
+        nlry(107) = 335142
+        nlry(108) = 3411
+        nlry(109) = 1450
+        nlry(110) = 200042
+        nlry(111) = 2413
+        nlry(112) = 723293
+        nlry(113) = 1197
+        nlry(114) = 2637
+        nlry(115) = 399947
+        nlry(116) = 3365
+        nlry(117) = 3410
+        nlry(118) = 334676
+        nlry(119) = 2906
+        nlry(120) = 1389
+        nlry(121) = 133467
+        nlry(122) = 1179
+        nlry(123) = 464023
+        nlry(124) = 2635
+        nlry(125) = 2725
+        nlry(126) = 333477
+        nlry(127) = 1746
+        nlry(128) = 2778
+        nlry(129) = 199350
+        nlry(130) = 2359
+        nlry(131) = 526639
+        nlry(132) = 1175
+        nlry(133) = 1611
+        nlry(134) = 396618
+        nlry(135) = 3749
+        nlry(136) = 1714
+        nlry(137) = 267628
+        nlry(138) = 2734
+        nlry(139) = 2350
+        nlry(140) = 203054
+        nlry(141) = 3222
+        nlry(142) = 465557
+        nlry(143) = 3402
+        nlry(144) = 3493
+        nlry(145) = 330581
+        nlry(146) = 1386
+        nlry(147) = 2669
+        nlry(148) = 264797
+        nlry(149) = 1325
+        nlry(150) = 529707
+        nlry(151) = 2709
+        nlry(152) = 2890
+        nlry(153) = 399018
+        nlry(154) = 2773
+        nlry(155) = 1370
+        nlry(156) = 267450
+        nlry(157) = 2651
+        nlry(158) = 1323
+        nlry(159) = 202023
+        nlry(160) = 1683
+        nlry(161) = 462419
+        nlry(162) = 1706
+        nlry(163) = 2773
+        nlry(164) = 330165
+        nlry(165) = 1206
+        nlry(166) = 2647
+        nlry(167) = 264782
+        nlry(168) = 3350
+        nlry(169) = 531750
+        nlry(170) = 3410
+        nlry(171) = 3498
+        nlry(172) = 396650
+        nlry(173) = 1389
+        nlry(174) = 1198
+        nlry(175) = 267421
+        nlry(176) = 2605
+        nlry(177) = 3349
+        nlry(178) = 138021
         year = DateAndTime.Year(curTime)
         month = DateAndTime.Month(curTime)
         day = curTime.Day
@@ -337,13 +416,13 @@ Public Class Form1
         Return (nl & ry & rm)
     End Function
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Each button ID is the DiffUnitCombo index of the same unit (季, 年, 日, 月, 周). The returned
-        ' ID is written straight into SelectedIndex.
-        Dim c As New VistaControls.TaskDialog.CustomButton(2, "选择单位""日""" & vbLf & "将计算结果的单位设为""日""")
-        Dim c1 As New VistaControls.TaskDialog.CustomButton(3, "选择单位""月""" & vbLf & "将计算结果的单位设为""月""")
-        Dim c2 As New VistaControls.TaskDialog.CustomButton(1, "选择单位""年""" & vbLf & "将计算结果的单位设为""年""")
-        Dim c3 As New VistaControls.TaskDialog.CustomButton(4, "选择单位""周""" & vbLf & "将计算结果的单位设为""周""")
-        Dim c4 As New VistaControls.TaskDialog.CustomButton(0, "选择单位""季度""" & vbLf & "将计算结果的单位设为""季度""")
+        ' Each button ID is 100 plus the DiffUnitCombo index of the same unit (季, 年, 日, 月, 周), clear
+        ' of the ids of OK (1) and the close box (2), which leave the unit unset.
+        Dim c As New VistaControls.TaskDialog.CustomButton(102, "选择单位""日""" & vbLf & "将计算结果的单位设为""日""")
+        Dim c1 As New VistaControls.TaskDialog.CustomButton(103, "选择单位""月""" & vbLf & "将计算结果的单位设为""月""")
+        Dim c2 As New VistaControls.TaskDialog.CustomButton(101, "选择单位""年""" & vbLf & "将计算结果的单位设为""年""")
+        Dim c3 As New VistaControls.TaskDialog.CustomButton(104, "选择单位""周""" & vbLf & "将计算结果的单位设为""周""")
+        Dim c4 As New VistaControls.TaskDialog.CustomButton(100, "选择单位""季度""" & vbLf & "将计算结果的单位设为""季度""")
         Dim but As CustomButton() = New CustomButton() {c, c1, c2, c3, c4}
         Dim d3 As New VistaControls.TaskDialog.TaskDialog("拜托，没有些单位是要扣分的！", "错误提示", "请选择单位。", TaskDialogButton.OK, TaskDialogIcon.SecurityShieldBlue)
         d3.CustomButtons = but
@@ -351,7 +430,7 @@ Public Class Form1
         Dim z5 As Results
         If DiffUnitCombo.SelectedIndex = -1 Then
             z5 = d3.Show()
-            DiffUnitCombo.SelectedIndex = z5.ButtonID
+            If z5.ButtonID >= 100 Then DiffUnitCombo.SelectedIndex = z5.ButtonID - 100
         End If
         Select Case DiffUnitCombo.SelectedIndex
             Case 2
@@ -375,20 +454,20 @@ Public Class Form1
         ' Any runtime error jumps to L1, including a non-numeric AmountBox.Text failing conversion
         ' in DateAdd.
         On Error GoTo L1
-        Dim c As New VistaControls.TaskDialog.CustomButton(0, "选择操作""加""" & vbLf & "计算结果将成为输入日期加上所输入值。")
-        Dim c1 As New VistaControls.TaskDialog.CustomButton(1, "选择操作""减""" & vbLf & "计算结果将成为输入日期减去所输入值。")
+        Dim c As New VistaControls.TaskDialog.CustomButton(100, "选择操作""加""" & vbLf & "计算结果将成为输入日期加上所输入值。")
+        Dim c1 As New VistaControls.TaskDialog.CustomButton(101, "选择操作""减""" & vbLf & "计算结果将成为输入日期减去所输入值。")
         Dim but As CustomButton() = New CustomButton() {c, c1}
         Dim d3 As New VistaControls.TaskDialog.TaskDialog("同学，你是要加呀？还是要减呀？", "错误提示", "请选择""加""或""减""。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
         d3.CustomButtons = but
         d3.UseCommandLinks = True
 
-        ' These IDs follow AddUnitCombo's order (年, 季, 月, 日, 周), which differs from
+        ' These IDs are 100 plus AddUnitCombo's order (年, 季, 月, 日, 周), which differs from
         ' DiffUnitCombo's order.
-        Dim c4 As New VistaControls.TaskDialog.CustomButton(3, "选择单位""日""" & vbLf & "将输入值的单位设为""日""")
-        Dim c5 As New VistaControls.TaskDialog.CustomButton(2, "选择单位""月""" & vbLf & "将输入值的单位设为""月""")
-        Dim c6 As New VistaControls.TaskDialog.CustomButton(0, "选择单位""年""" & vbLf & "将输入值的单位设为""年""")
-        Dim c7 As New VistaControls.TaskDialog.CustomButton(4, "选择单位""周""" & vbLf & "将输入值的单位设为""周""")
-        Dim c8 As New VistaControls.TaskDialog.CustomButton(1, "选择单位""季度""" & vbLf & "将输入值的单位设为""季度""")
+        Dim c4 As New VistaControls.TaskDialog.CustomButton(103, "选择单位""日""" & vbLf & "将输入值的单位设为""日""")
+        Dim c5 As New VistaControls.TaskDialog.CustomButton(102, "选择单位""月""" & vbLf & "将输入值的单位设为""月""")
+        Dim c6 As New VistaControls.TaskDialog.CustomButton(100, "选择单位""年""" & vbLf & "将输入值的单位设为""年""")
+        Dim c7 As New VistaControls.TaskDialog.CustomButton(104, "选择单位""周""" & vbLf & "将输入值的单位设为""周""")
+        Dim c8 As New VistaControls.TaskDialog.CustomButton(101, "选择单位""季度""" & vbLf & "将输入值的单位设为""季度""")
         Dim but1 As CustomButton() = New CustomButton() {c4, c5, c6, c7, c8}
         Dim d4 As New VistaControls.TaskDialog.TaskDialog("拜托，没有些单位是要扣分的！", "错误提示", "请选择单位。", TaskDialogButton.OK, TaskDialogIcon.SecurityShieldBlue)
         d4.CustomButtons = but1
@@ -399,10 +478,10 @@ Public Class Form1
         ' -1, and Case Else then leaves the result unchanged.
         If OperationCombo.SelectedIndex = -1 Then
             z2 = d3.Show()
-            OperationCombo.SelectedIndex = z2.ButtonID
+            If z2.ButtonID >= 100 Then OperationCombo.SelectedIndex = z2.ButtonID - 100
         ElseIf AddUnitCombo.SelectedIndex = -1 Then
             z4 = d4.Show()
-            AddUnitCombo.SelectedIndex = z4.ButtonID
+            If z4.ButtonID >= 100 Then AddUnitCombo.SelectedIndex = z4.ButtonID - 100
         End If
         If OperationCombo.SelectedIndex = 0 Then
             Select Case AddUnitCombo.SelectedIndex

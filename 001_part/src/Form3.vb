@@ -44,14 +44,18 @@ Public Class Form3
             d3 = CType(FirstSecondsBox.Text, Int32) '秒
             d4 = CType(FactorBox.Text, Int32)
             ' Division is done as multiplication by the reciprocal, so the parts may become
-            ' fractional.
+            ' fractional. A fraction of a degree or minute is carried down as minutes or seconds,
+            ' so only the seconds keep one.
             If DivideRadio.Checked Then d4 = 1 / d4
             d1 = d1 * d4
-            d2 = d2 * d4
-            d3 = d3 * d4
-            d2 += d3 \ 60
+            d2 = d2 * d4 + (d1 - Int(d1)) * 60
+            d1 = Int(d1)
+            d3 = d3 * d4 + (d2 - Int(d2)) * 60
+            d2 = Int(d2)
+            ' Int rounds down, where \ would round 59.5 seconds up to a whole minute.
+            d2 += Int(d3 / 60)
             d3 = d3 Mod 60
-            d1 += d2 \ 60
+            d1 += Int(d2 / 60)
             d2 = d2 Mod 60
             If d3 > 60 Then
                 d2 += d3 \ 60

@@ -18,10 +18,8 @@ Public Class Form4
         ' Any failing statement is skipped and the next one runs. A bad or empty input never
         ' raises an error and still reaches the output assignment.
         On Error Resume Next
-        ' CInt keeps only a whole number. Fractions round to the nearest integer, with ties to
-        ' even, so "2.5" becomes 2 and "3.5" becomes 4. Text beyond the Int32 range (±2147483647)
-        ' fails here.
-        Dim xy As Object = CInt(LengthInput.Text)
+        ' CDbl keeps a fraction, so "2.5" stays 2.5. Text that is not a number fails here.
+        Dim xy As Object = CDbl(LengthInput.Text)
         ' The Case numbers are list indexes and are not listed in order. Each index pairs with the
         ' item at that position in LengthFromCombo.Items, so reordering the designer list changes
         ' which factor applies. No item is selected at start, so SelectedIndex is -1, no case
@@ -119,7 +117,7 @@ Public Class Form4
     ''' </summary>
     Private Sub LengthFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LengthFromCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(LengthInput.Text)
+        Dim xy As Object = CDbl(LengthInput.Text)
         Select Case LengthToCombo.SelectedIndex
             Case 0
                 xy *= 0.001
@@ -209,7 +207,7 @@ Public Class Form4
     ''' </summary>
     Private Sub LengthToCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LengthToCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(LengthInput.Text)
+        Dim xy As Object = CDbl(LengthInput.Text)
         Select Case LengthToCombo.SelectedIndex
             Case 0
                 xy *= 0.001
@@ -298,7 +296,7 @@ Public Class Form4
         ' This handler and the two area list handlers below share one factor table, and the three
         ' copies must stay identical. Indexes follow the order of AreaFromCombo.Items.
         On Error Resume Next
-        Dim xy As Object = CInt(AreaInput.Text)
+        Dim xy As Object = CDbl(AreaInput.Text)
         Select Case AreaToCombo.SelectedIndex
             Case 0
                 ' Index 0 and index 3 differ by a factor of one million (0.000001 against 1).
@@ -362,7 +360,7 @@ Public Class Form4
 
     Private Sub AreaFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles AreaFromCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(AreaInput.Text)
+        Dim xy As Object = CDbl(AreaInput.Text)
         Select Case AreaToCombo.SelectedIndex
             Case 0
                 xy *= 0.000001
@@ -424,7 +422,7 @@ Public Class Form4
 
     Private Sub AreaToCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles AreaToCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(AreaInput.Text)
+        Dim xy As Object = CDbl(AreaInput.Text)
         Select Case AreaToCombo.SelectedIndex
             Case 0
                 xy *= 0.000001
@@ -488,34 +486,34 @@ Public Class Form4
         ' This handler, TimeFromCombo_SelectedIndexChanged and TimeInput_TextChanged share one
         ' time factor table. Indexes follow the order of TimeFromCombo.Items.
         On Error Resume Next
-        Dim xy As Object = CInt(TimeInput.Text)
+        Dim xy As Object = CDbl(TimeInput.Text)
         Select Case TimeToCombo.SelectedIndex
             Case 0
                 xy *= 0.01
             Case 1
                 xy *= 0.1
             Case 2
-                ' Index 2 is the factor-1 entry. Index 4 uses 365.5 per index 2, and the later
+                ' Index 2 is the factor-1 entry. Index 4 uses 365.25 per index 2, and the later
                 ' entries are built from it.
                 xy *= 1
             Case 3
                 xy *= 12
             Case 4
-                xy *= 365.5
+                xy *= 365.25
             Case 5
                 xy *= 52
             Case 6
                 xy *= 4
             Case 7
-                ' Derived from index 4: 365.5 × 24 = 8772. Index 8 is 8772 × 60 = 526320, and
-                ' index 9 is 526320 × 60 = 31579200. Changing 365.5 means recomputing all three.
-                xy *= 8772
+                ' Derived from index 4: 365.25 × 24 = 8766. Index 8 is 8766 × 60 = 525960, and
+                ' index 9 is 525960 × 60 = 31557600. Changing 365.25 means recomputing all three.
+                xy *= 8766
             Case 8
-                xy *= 526320
+                xy *= 525960
             Case 9
-                xy *= 31579200
+                xy *= 31557600
             Case 10
-                xy *= 31579200000
+                xy *= 31557600000
         End Select
         Select Case TimeFromCombo.SelectedIndex
             Case 0
@@ -527,26 +525,26 @@ Public Class Form4
             Case 3
                 xy /= 12
             Case 4
-                xy /= 365.5
+                xy /= 365.25
             Case 5
                 xy /= 52
             Case 6
                 xy /= 4
             Case 7
-                xy /= 8772
+                xy /= 8766
             Case 8
-                xy /= 526320
+                xy /= 525960
             Case 9
-                xy /= 31579200
+                xy /= 31557600
             Case 10
-                xy /= 31579200000
+                xy /= 31557600000
         End Select
         TimeOutput.Text = xy
     End Sub
 
     Private Sub TimeFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TimeFromCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(TimeInput.Text)
+        Dim xy As Object = CDbl(TimeInput.Text)
         Select Case TimeToCombo.SelectedIndex
             Case 0
                 xy *= 0.01
@@ -557,19 +555,19 @@ Public Class Form4
             Case 3
                 xy *= 12
             Case 4
-                xy *= 365.5
+                xy *= 365.25
             Case 5
                 xy *= 52
             Case 6
                 xy *= 4
             Case 7
-                xy *= 8772
+                xy *= 8766
             Case 8
-                xy *= 526320
+                xy *= 525960
             Case 9
-                xy *= 31579200
+                xy *= 31557600
             Case 10
-                xy *= 31579200000
+                xy *= 31557600000
         End Select
         Select Case TimeFromCombo.SelectedIndex
             Case 0
@@ -581,26 +579,26 @@ Public Class Form4
             Case 3
                 xy /= 12
             Case 4
-                xy /= 365.5
+                xy /= 365.25
             Case 5
                 xy /= 52
             Case 6
                 xy /= 4
             Case 7
-                xy /= 8772
+                xy /= 8766
             Case 8
-                xy /= 526320
+                xy /= 525960
             Case 9
-                xy /= 31579200
+                xy /= 31557600
             Case 10
-                xy /= 31579200000
+                xy /= 31557600000
         End Select
         TimeOutput.Text = xy
     End Sub
 
     Private Sub TimeInput_TextChanged(sender As Object, e As EventArgs) Handles TimeInput.TextChanged
         On Error Resume Next
-        Dim xy As Object = CInt(TimeInput.Text)
+        Dim xy As Object = CDbl(TimeInput.Text)
         Select Case TimeToCombo.SelectedIndex
             Case 0
                 xy *= 0.01
@@ -611,19 +609,19 @@ Public Class Form4
             Case 3
                 xy *= 12
             Case 4
-                xy *= 365.5
+                xy *= 365.25
             Case 5
                 xy *= 52
             Case 6
                 xy *= 4
             Case 7
-                xy *= 8772
+                xy *= 8766
             Case 8
-                xy *= 526320
+                xy *= 525960
             Case 9
-                xy *= 31579200
+                xy *= 31557600
             Case 10
-                xy *= 31579200000
+                xy *= 31557600000
         End Select
         Select Case TimeFromCombo.SelectedIndex
             Case 0
@@ -635,19 +633,19 @@ Public Class Form4
             Case 3
                 xy /= 12
             Case 4
-                xy /= 365.5
+                xy /= 365.25
             Case 5
                 xy /= 52
             Case 6
                 xy /= 4
             Case 7
-                xy /= 8772
+                xy /= 8766
             Case 8
-                xy /= 526320
+                xy /= 525960
             Case 9
-                xy /= 31579200
+                xy /= 31557600
             Case 10
-                xy /= 31579200000
+                xy /= 31557600000
         End Select
         TimeOutput.Text = xy
     End Sub
@@ -656,7 +654,7 @@ Public Class Form4
         ' The capacity factors are bytes per unit, in powers of 1024. Example from GB to MB: 2 ×
         ' 1073741824 ÷ 1048576 = 2048. The two capacity list handlers below repeat this body.
         On Error Resume Next
-        Dim xy As Object = CInt(CapacityInput.Text)
+        Dim xy As Object = CDbl(CapacityInput.Text)
         Select Case CapacityFromCombo.SelectedIndex
             Case 0
                 xy *= 1
@@ -693,7 +691,7 @@ Public Class Form4
 
     Private Sub CapacityFromCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CapacityFromCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(CapacityInput.Text)
+        Dim xy As Object = CDbl(CapacityInput.Text)
         Select Case CapacityFromCombo.SelectedIndex
             Case 0
                 xy *= 1
@@ -723,7 +721,7 @@ Public Class Form4
 
     Private Sub CapacityToCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CapacityToCombo.SelectedIndexChanged
         On Error Resume Next
-        Dim xy As Object = CInt(CapacityInput.Text)
+        Dim xy As Object = CDbl(CapacityInput.Text)
         Select Case CapacityFromCombo.SelectedIndex
             Case 0
                 xy *= 1

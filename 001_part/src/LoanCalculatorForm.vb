@@ -166,7 +166,11 @@ Public Class LoanCalculatorForm
             MsgBox(ex.Message)
         End Try
 
-        ' CDbl throws on non-numeric text, unlike Val above.
+        ' CDbl throws on non-numeric text, unlike Val above, so such text is refused first.
+        If Not IsNumeric(AmountTextBox.Text) Then
+            TaskDialog.Show("同志，我们这里不太欢迎其他字符……", "错误提示", "请确认您输入的是数字。", TaskDialogButton.OK, TaskDialogIcon.SecurityShield)
+            Exit Sub
+        End If
         douMonery = CDbl(AmountTextBox.Text)
         If douMonery < 0 Then
             TaskDialog.Show("免费送房，速来抢购……", "错误提示", "贷款金额小于0。", TaskDialogButton.OK, TaskDialogIcon.Information)
@@ -178,8 +182,8 @@ Public Class LoanCalculatorForm
 
         Dim myButton(1) As CustomButton
         Dim CustomButtons() As CustomButton
-        myButton(0) = New CustomButton(1, "选择类型""等额本金""" & vbLf & "将按照等额本金方法计算")
-        myButton(1) = New CustomButton(0, "选择类型""等额本息""" & vbLf & "将按照等额本息方法计算")
+        myButton(0) = New CustomButton(101, "选择类型""等额本金""" & vbLf & "将按照等额本金方法计算")
+        myButton(1) = New CustomButton(100, "选择类型""等额本息""" & vbLf & "将按照等额本息方法计算")
         CustomButtons = myButton
         Dim taskDialogOptions As TaskDialog = New TaskDialog("请选择贷款类型！", "错误提示", "选择""等额本息""或""等额本息""", TaskDialogButton.OK, TaskDialogIcon.ShieldBlue)
         taskDialogOptions.CustomButtons = CustomButtons
@@ -189,9 +193,10 @@ Public Class LoanCalculatorForm
             Case -1
                 Dim i As Results
                 i = taskDialogOptions.Show()
-                ' Button IDs 0 and 1 match the combo's item order. This only sets the type; no
-                ' schedule is drawn until the next click.
-                LoanTypeComboBox.SelectedIndex = i.ButtonID
+                ' Button IDs 100 and 101 are the combo's item order plus 100, clear of the ids of
+                ' OK (1) and the close box (2), which leave the type unset. This only sets the
+                ' type; no schedule is drawn until the next click.
+                If i.ButtonID >= 100 Then LoanTypeComboBox.SelectedIndex = i.ButtonID - 100
             Case 0
                 等额本息()
             Case 1
@@ -210,6 +215,10 @@ Public Class LoanCalculatorForm
             TaskDialog.Show("你取的是谁的钱啊？", "错误提示", "请确认取款时间不在存款时间前。", TaskDialogButton.OK, TaskDialogIcon.SecurityError)
             Exit Sub
 
+        End If
+        If Not IsNumeric(DepositTextBox.Text) Or Not IsNumeric(DepositRateTextBox.Text) Then
+            TaskDialog.Show("同志，我们这里不太欢迎其他字符……", "错误提示", "请确认您输入的是数字。", TaskDialogButton.OK, TaskDialogIcon.SecurityShield)
+            Exit Sub
         End If
         Dim i
         ' DateDiff by year subtracts the calendar years, so the days between the dates don't

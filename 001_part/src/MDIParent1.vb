@@ -39,15 +39,15 @@ Public Class MDIParent1
         Select Case Code
             Case 16
                 For i = 4 To 11
-                    strResult &= LCase(Hex(Buffer(i)))
+                    strResult &= Buffer(i).ToString("x2")
                 Next
             Case 32
                 For i = 0 To 15
-                    strResult &= LCase(Hex(Buffer(i)))
+                    strResult &= Buffer(i).ToString("x2")
                 Next
             Case Else
                 For i = 0 To Buffer.Length - 1
-                    strResult &= LCase(Hex(Buffer(i)))
+                    strResult &= Buffer(i).ToString("x2")
                 Next
         End Select
         Return strResult
@@ -114,7 +114,7 @@ Public Class MDIParent1
     ''' 直接计算表达式
     ''' </summary>
     ''' <param name="expression">数学表达式</param>
-    ''' <returns>表达式的结果</returns>
+    ''' <returns>表达式的结果；表达式不能编译时为第一条编译错误</returns>
     Public Function Calculate(ByVal expression As String)
         Dim m_Value As Object
         Dim myAssembly As System.Reflection.Assembly
@@ -133,6 +133,7 @@ Public Class MDIParent1
         cp.GenerateInMemory = False '不要生成到内存
         Dim cr As System.CodeDom.Compiler.CompilerResults
         cr = vbp.CompileAssemblyFromSource(cp, sb.ToString)
+        If cr.Errors.HasErrors Then Return cr.Errors(0).ErrorText
         myAssembly = cr.CompiledAssembly
         Dim obj As Object = myAssembly.CreateInstance(clsName)
         Dim tp As Type = obj.GetType

@@ -80,6 +80,9 @@ Public Class CalculatorTests
         main.cacbox.Text = "1+2*3"
         main.cacstright.PerformClick()
         Assert.Equal("1+2*3 = 7", main.cacbox.Text)
+        main.cacbox.Text = "1+"
+        main.cacstright.PerformClick()
+        Assert.Matches("^1\+ = .*expected", main.cacbox.Text)
     End Sub
 
     <Fact>
@@ -155,6 +158,8 @@ Public Class CalculatorTests
         Next
         form.MonthCalendar1.SetDate(#1/25/2020#)
         Assert.Contains(Answering(Sub() form.Button8.PerformClick()), Function(s) s.Contains("农历庚子年(鼠)正月初一星期六"))
+        form.MonthCalendar1.SetDate(#12/15/2026#)
+        Assert.Contains(Answering(Sub() form.Button8.PerformClick()), Function(s) s.Contains("农历丙午年(马)十一月初七星期二"))
     End Sub
 
     <Theory>
@@ -180,7 +185,8 @@ Public Class CalculatorTests
     <InlineData(0, "1", "30", "40", "2", "4°11′10″")>
     <InlineData(1, "10", "5", "0", "0,10,0", "9°55′0″")>
     <InlineData(2, "1", "30", "0", "2", "3°0′0″")>
-    <InlineData(3, "3", "0", "0", "2", "1.5°0′0″")>
+    <InlineData(3, "1", "0", "0", "2", "0°30′0″")>
+    <InlineData(3, "0", "0", "119", "2", "0°0′59.5″")>
     Public Sub AnglesAreAddedSubtractedMultipliedAndDivided(ByVal operation As Integer, ByVal degrees As String, ByVal minutes As String, ByVal seconds As String, ByVal other As String, ByVal result As String)
         Dim form = Shown(Of 多功能计算器.Form3)()
         Dim radios = {form.AddRadio, form.SubtractRadio, form.MultiplyRadio, form.DivideRadio}
@@ -206,6 +212,7 @@ Public Class CalculatorTests
     <Theory>
     <InlineData("Length", "1", 0, 5, 1000)>
     <InlineData("Length", "3", 5, 2, 9)>
+    <InlineData("Length", "2.5", 0, 5, 2500)>
     <InlineData("Area", "1", 1, 3, 10000)>
     <InlineData("Time", "2", 2, 3, 24)>
     <InlineData("Time", "1", 9, 10, 1000)>
@@ -257,6 +264,7 @@ Public Class CalculatorTests
     <InlineData("101", "6", "1000", "贷款时间大于100年.")>
     <InlineData("1", "-1", "1000", "年利率小于0.")>
     <InlineData("1", "6", "-5", "贷款金额小于0。")>
+    <InlineData("1", "6", "abc", "请确认您输入的是数字。")>
     Public Sub LoanChecksRefuseTheInput(ByVal years As String, ByVal rate As String, ByVal amount As String, ByVal message As String)
         Dim seen As List(Of String) = Nothing
         Assert.Empty(Loan(years, rate, amount, 0, seen).ListView1.Items)
@@ -284,6 +292,9 @@ Public Class CalculatorTests
         Assert.Equal(10609, CDbl(form.TextBox4.Text), 6)
         form.WithdrawDatePicker.Value = #12/31/2019#
         Assert.Contains(Answering(Sub() form.Button2.PerformClick()), Function(s) s.Contains("请确认取款时间不在存款时间前。"))
+        form.WithdrawDatePicker.Value = #6/1/2022#
+        form.DepositTextBox.Text = ""
+        Assert.Contains(Answering(Sub() form.Button2.PerformClick()), Function(s) s.Contains("请确认您输入的是数字。"))
         form.CommandLink1.PerformClick()
         form.Button3.PerformClick()
         Assert.Equal(1, form.TabControl1.SelectedIndex)
