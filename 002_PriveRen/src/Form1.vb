@@ -35,20 +35,24 @@ Partial Public Class Form1
         End If
         ProfileLable.Text = "<div align=""center"">" + now.User.Name + resources.GetString("by") + now.Source + "</div>"
         UsernameItem.Text = now.User.Name + "(" + now.User.ScreenName + ")"
-        DescribtionToolStripMenuItem.Tag = """" + now.User.Description + """"""
+        DescribtionToolStripMenuItem.Tag = """" + now.User.Description + """"
         FavouritesToolStripMenuItem.Text = resources.GetString("FavouriteCount") + ":" + CStr(now.User.FavoritesCount)
         FollowersToolStripMenuItem.Text = getrec("FollowersCount") + CStr(now.User.FollowersCount)
         FriendsToolStripMenuItem.Text = getrec("FriendCount") + CStr(now.User.FriendsCount)
         LocationToolStripMenuItem.Text = getrec("Location") + now.User.Location
-        ' Whether the author's ID is in FollowersIDs picks the menu text. It reuses the texts
-        ' stored under the Label15 and Label6 keys.
-        If Not api.FollowersIDs.Contains(now.User.ID) Then FollowToolStripMenuItem.Text = getrec("Label15.Text") + " " + now.User.Name Else FollowToolStripMenuItem.Text = getrec("Label6.Text") + " " + now.User.Name
+        ' Whether the author's ID is in FriendsIDs (whom the user follows) picks the menu text. It
+        ' reuses the texts stored under the Label15 and Label6 keys.
+        If Not api.FriendsIDs.Contains(now.User.ID) Then FollowToolStripMenuItem.Text = getrec("Label15.Text") + " " + now.User.Name Else FollowToolStripMenuItem.Text = getrec("Label6.Text") + " " + now.User.Name
         If Not api.BlockedIDs.Contains(now.User.ID) Then BlockToolStripMenuItem.Text = getrec("Block") + " " + now.User.Name Else BlockToolStripMenuItem.Text = getrec("UnBlock") + " " + now.User.Name
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' On a drop-down list, a Text that matches an item selects it. That raises
+        ' SelectedIndexChanged and applies the saved language, before the first status is shown,
+        ' so the designer texts it applies don't replace the status and the user menu.
+        ComboBox1.Text = My.Settings.Language
         ' Authenticate before the first fetch. If the fetch fails, only the view label shows the
-        ' failure, and the settings below still load.
+        ' failure, and the setting below still loads.
         api.AuthenticateAs(My.Settings("un"), My.Settings("pw"))
         Try
             now = api.HomeTimeline()(0)
@@ -58,9 +62,6 @@ Partial Public Class Form1
         End Try
         ' Setting Checked raises CheckedChanged, which writes the same value back to the setting.
         CheckBox1.Checked = My.Settings.Autologin
-        ' On a drop-down list, a Text that matches an item selects it. That raises
-        ' SelectedIndexChanged and applies the saved language.
-        ComboBox1.Text = My.Settings.Language
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
@@ -75,28 +76,42 @@ Partial Public Class Form1
         If order < 1 Then
             Label2.Enabled = False
         Else
-            order -= 1
-            api.AuthenticateAs(My.Settings("un"), My.Settings("pw"))
-            ' The whole home timeline is fetched again, and order indexes into it.
-            now = api.HomeTimeline()(order)
-            update_tweet()
+            step_order(-1)
         End If
     End Sub
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
-        order += 1
-        api.AuthenticateAs(My.Settings("un"), My.Settings("pw"))
-        now = api.HomeTimeline()(order)
-        update_tweet()
+        step_order(1)
         Label2.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' Fetches the whole list of the view that stat marks again and shows the item by places past
+    ''' order. Past either end, or when the fetch fails, order stays and the profile line says so.
+    ''' </summary>
+    Private Sub step_order(ByVal by As Integer)
+        Try
+            api.AuthenticateAs(My.Settings("un"), My.Settings("pw"))
+            If stat = 3 Then
+                nowdm = api.DirectMessages()(order + by)
+                ViewLable.Text = nowdm.Text
+                ProfileLable.Text = getrec("ByDM") + nowdm.Sender.Name
+            Else
+                now = If(stat = 1, api.UserTimeline(), If(stat = 4, api.PublicTimeline(), api.HomeTimeline()))(order + by)
+                update_tweet()
+            End If
+            order += by
+        Catch
+            ProfileLable.Text = getrec(If(stat = 3, "NoDM", "NoTweet"))
+        End Try
+    End Sub
+
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
-        TextBox1.Text = "RT @" + now.User.Name + ": " + now.Text
+        TextBox1.Text = "RT @" + now.User.ScreenName + ": " + now.Text
     End Sub
 
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
-        TextBox1.Text = "@" + now.User.Name
+        TextBox1.Text = "@" + now.User.ScreenName
     End Sub
 
     Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
@@ -117,13 +132,15 @@ Partial Public Class Form1
         End Try
     End Sub
     Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label13.Click
-        ' This uses the Favorited flag cached in now. The label text changes only on the next
-        ' update_tweet.
+        ' This uses the Favorited flag cached in now, and turns it and the label text over after
+        ' the call.
         If now.Favorited Then
             api.DeleteFavorite(now.ID)
         Else
             api.AddFavorite(now.ID)
         End If
+        now.Favorited = Not now.Favorited
+        Label13.Text = If(now.Favorited, getrec("UnFavorite"), getrec("Favorite"))
     End Sub
 
     Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click
@@ -140,9 +157,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label15.Click
-        ' If the author is not in FollowersIDs, the name typed in TextBox1 is followed, not the
-        ' shown author.
-        If Not api.FollowersIDs.Contains(now.User.ID) Then
+        ' If the user already follows the shown author (FriendsIDs), the name typed in TextBox1 is
+        ' followed; otherwise the shown author.
+        If api.FriendsIDs.Contains(now.User.ID) Then
             Try
                 api.Follow(TextBox1.Text)
                 ProfileLable.Text = getrec("FollowSuccLeft") + TextBox1.Text + getrec("FollowSuccRight")
@@ -172,12 +189,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
-        stat = 4
-        order = 0
-        Label2.Enabled = False
-        api.AuthenticateAs(My.Settings("un"), My.Settings("pw"))
-        now = api.PublicTimeline()(0)
-        update_tweet()
+        Try
+            stat = 4
+            order = 0
+            Label2.Enabled = False
+            api.AuthenticateAs(My.Settings("un"), My.Settings("pw"))
+            now = api.PublicTimeline()(0)
+            update_tweet()
+        Catch
+            ProfileLable.Text = getrec("NoTweet")
+        End Try
     End Sub
 
     Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
@@ -269,7 +290,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub FollowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FollowToolStripMenuItem.Click
-        If Not api.FollowersIDs.Contains(now.User.ID) Then
+        If Not api.FriendsIDs.Contains(now.User.ID) Then
             api.Follow(now.User.ID)
         Else
             api.UnFollow(now.User.ID)

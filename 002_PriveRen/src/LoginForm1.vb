@@ -9,8 +9,15 @@ Public Class LoginForm1
             Label2.Visible = True
             Label2.Text = resources.GetString("Signup")
             Dim Api As New TwitterVB2.TwitterAPI
-            Api.AuthenticateAs(UsernameTextBox.Text, PasswordTextBox.Text)
-            Debug.Print(CStr(Api.AccountInformation().ID))
+            Try
+                Api.AuthenticateAs(UsernameTextBox.Text, PasswordTextBox.Text)
+                Debug.Print(CStr(Api.AccountInformation().ID))
+            Catch
+                Label1.Visible = True
+                Label2.Visible = False
+                Label1.Text = resources.GetString("LoginFailed")
+                Exit Sub
+            End Try
             My.Settings.un = UsernameTextBox.Text
             My.Settings.pw = PasswordTextBox.Text
             My.Settings.Autologin = CheckBox1.Checked

@@ -79,6 +79,12 @@ Public Class TwitterAPI
         Return (From a In data.Accounts Where a.Following.Contains(myself.Id) Select a.Id).ToList()
     End Function
 
+    ''' <summary>The ids of the accounts that the signed-in account follows.</summary>
+    Public Function FriendsIDs() As List(Of Long)
+        Dim data As Store = Store.Load()
+        Return Current(data).Following
+    End Function
+
     Public Function BlockedIDs() As List(Of Long)
         Dim data As Store = Store.Load()
         Return Current(data).Blocked

@@ -61,6 +61,12 @@ Public Class ClientTests
         Assert.True(form.Label1.Visible)
         Assert.Equal("密码至少要有6个字符。", form.Label1.Text)
         Assert.False(ClientShown())
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(store))
+        IO.File.WriteAllText(store, "no service here")
+        form.PasswordTextBox.Text = "secret1"
+        form.OK.PerformClick()
+        Assert.Equal("登录失败。请重试。", form.Label1.Text)
+        Assert.False(ClientShown())
     End Sub
 
     <Fact>
@@ -75,6 +81,18 @@ Public Class ClientTests
         Assert.False(settings.Autologin)
         Assert.True(form.IsDisposed)
         Assert.True(ClientShown())
+    End Sub
+
+    <Fact>
+    Public Sub PasswordIsSavedOnlyWhenRemembered()
+        Dim form = Login()
+        form.UsernameTextBox.Text = "alice"
+        form.PasswordTextBox.Text = "secret1"
+        form.OK.PerformClick()
+        Assert.True(ClientShown())
+        settings.Save()
+        settings.Reload()
+        Assert.Equal({"alice", ""}, {settings.un, settings.pw})
     End Sub
 
     <Fact>
@@ -117,6 +135,7 @@ Public Class ClientTests
         Dim form = Client("alice")
         Assert.Equal("second", form.ViewLable.Text)
         Assert.Contains("bob 来自 web", form.ProfileLable.Text)
+        Assert.Equal("bob(bob)", form.UsernameItem.Text)
         ClickOn(form.Label3)
         ClickOn(form.Label3)
         Assert.Equal("mine", form.ViewLable.Text)
@@ -124,16 +143,23 @@ Public Class ClientTests
         Assert.Equal("first", form.ViewLable.Text)
         ClickOn(form.Label9)
         Assert.Equal("mine", form.ViewLable.Text)
+        ClickOn(form.Label3)
+        Assert.Equal({"mine", "没有推文"}, {form.ViewLable.Text, form.ProfileLable.Text})
         Account("carol", "newest")
         ClickOn(form.Label11)
         Assert.Equal("newest", form.ViewLable.Text)
+        ClickOn(form.Label3)
+        Assert.Equal("second", form.ViewLable.Text)
         ClickOn(form.Label10)
         Assert.Equal("second", form.ViewLable.Text)
-        Assert.Equal({"bob(bob)", "关注者：1", "好友：0", "关注 bob", "屏蔽 bob"},
+        Assert.Equal({"bob(bob)", "关注者：1", "好友：0", "取消关注 bob", "屏蔽 bob"},
                      {form.UsernameItem.Text, form.FollowersToolStripMenuItem.Text, form.FriendsToolStripMenuItem.Text, form.FollowToolStripMenuItem.Text, form.BlockToolStripMenuItem.Text})
+        Account("bob").SendDirectMessage("alice", "older")
         Account("bob").SendDirectMessage("alice", "hi alice")
         ClickOn(form.Label12)
         Assert.Equal({"hi alice", "私信来自 bob"}, {form.ViewLable.Text, form.ProfileLable.Text})
+        ClickOn(form.Label3)
+        Assert.Equal("older", form.ViewLable.Text)
     End Sub
 
     <Fact>
@@ -144,6 +170,8 @@ Public Class ClientTests
         Assert.Equal("没有推文", form.ProfileLable.Text)
         ClickOn(form.Label12)
         Assert.Equal("没有私信", form.ProfileLable.Text)
+        ClickOn(form.Label11)
+        Assert.Equal("没有推文", form.ProfileLable.Text)
     End Sub
 
     <Fact>
@@ -190,6 +218,10 @@ Public Class ClientTests
         ClickOn(form.Label6)
         Assert.Equal("已取消关注", form.ProfileLable.Text)
         Assert.Empty(bob.FollowersIDs())
+        ClickOn(form.Label15)
+        Assert.Equal("已关注 bob。", form.ProfileLable.Text)
+        form.FollowToolStripMenuItem.PerformClick()
+        Assert.Empty(bob.FollowersIDs())
         form.FollowToolStripMenuItem.PerformClick()
         Assert.Contains(alice.AccountInformation().ID, bob.FollowersIDs())
         form.BlockToolStripMenuItem.PerformClick()
@@ -208,7 +240,6 @@ Public Class ClientTests
         alice.Follow("bob")
         Dim form = Client("alice")
         ClickOn(form.Label13)
-        ClickOn(form.Label10)
         Assert.True(alice.HomeTimeline()(0).Favorited)
         Assert.Equal("取消收藏", form.Label13.Text)
         ClickOn(form.Label13)

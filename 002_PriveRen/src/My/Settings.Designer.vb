@@ -13,11 +13,13 @@ Namespace My
         End Sub
 
         ' Mono saves a setting that was only read, never set, as an empty value; setting each one
-        ' to its own value before saving makes it save the value.
+        ' to its own value before saving makes it save the value. The password is kept in the
+        ' settings for the session, and saved only when it is to be remembered.
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             For Each value As Global.System.Configuration.SettingsPropertyValue In PropertyValues
                 value.PropertyValue = value.PropertyValue
             Next
+            If Not Rememberpassword Then pw = ""
         End Sub
 
         Public Shared ReadOnly Property [Default]() As MySettings
