@@ -101,7 +101,7 @@ namespace GrooveToolContainer
         }
         public void Dispose()
         {
-            this.Finalize();
+            this.UnadviseAll();
             System.GC.SuppressFinalize(this);
         }
     }
@@ -185,7 +185,7 @@ namespace GrooveToolContainer
         }
         public void Dispose()
         {
-            this.Finalize();
+            this.UnadviseAll();
             System.GC.SuppressFinalize(this);
         }
     }

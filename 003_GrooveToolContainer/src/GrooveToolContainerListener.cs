@@ -111,11 +111,16 @@ namespace GrooveToolContainer
             remove { remove_OnToolChanged(value); }
         }
 
+        ~DGrooveToolContainerListener_EventProvider()
+        {
+            UnadviseAll();
+        }
+
         /// <summary>
-        /// Unadvises every sink still in the list and releases the connection point. Like a
-        /// finalizer, it lets no exception out.
+        /// Unadvises every sink still in the list and releases the connection point: Dispose runs
+        /// it, or the finalizer when Dispose never ran. It lets no exception out.
         /// </summary>
-        public void Finalize()
+        private void UnadviseAll()
         {
             System.Threading.Monitor.Enter(this);
             try
@@ -145,11 +150,16 @@ namespace GrooveToolContainer
             remove { remove_OnToolChanged(value); }
         }
 
+        ~IGrooveToolContainerListener_EventProvider()
+        {
+            UnadviseAll();
+        }
+
         /// <summary>
-        /// Unadvises every sink still in the list and releases the connection point. Like a
-        /// finalizer, it lets no exception out.
+        /// Unadvises every sink still in the list and releases the connection point: Dispose runs
+        /// it, or the finalizer when Dispose never ran. It lets no exception out.
         /// </summary>
-        public void Finalize()
+        private void UnadviseAll()
         {
             System.Threading.Monitor.Enter(this);
             try

@@ -378,11 +378,15 @@ namespace GrooveTelespaceMembers {
             add { this.add_OnMemberDeleted(value); }
             remove { this.remove_OnMemberDeleted(value); }
         }
+        ~IGrooveTelespaceMembersListener_EventProvider() {
+            this.UnadviseAll();
+        }
+        
         /// <summary>
-        /// The cleanup that Dispose runs: unadvises every sink still in the list and releases the
-        /// connection point. Like a finalizer, it lets no exception out.
+        /// Unadvises every sink still in the list and releases the connection point: Dispose runs
+        /// it, or the finalizer when Dispose never ran. It lets no exception out.
         /// </summary>
-        public void Finalize() {
+        private void UnadviseAll() {
             try {
                 System.Threading.Monitor.Enter(this);
                 if ((this.m_ConnectionPoint != null)) {
@@ -414,7 +418,7 @@ namespace GrooveTelespaceMembers {
         /// this object.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            this.UnadviseAll();
             System.GC.SuppressFinalize(this);
         }
     }
@@ -751,11 +755,15 @@ namespace GrooveTelespaceMembers {
             add { this.add_OnMemberDeleted(value); }
             remove { this.remove_OnMemberDeleted(value); }
         }
+        ~DGrooveTelespaceMembersListener_EventProvider() {
+            this.UnadviseAll();
+        }
+        
         /// <summary>
-        /// The cleanup that Dispose runs: unadvises every sink still in the list and releases the
-        /// connection point. Like a finalizer, it lets no exception out.
+        /// Unadvises every sink still in the list and releases the connection point: Dispose runs
+        /// it, or the finalizer when Dispose never ran. It lets no exception out.
         /// </summary>
-        public void Finalize() {
+        private void UnadviseAll() {
             try {
                 System.Threading.Monitor.Enter(this);
                 if ((this.m_ConnectionPoint != null)) {
@@ -786,7 +794,7 @@ namespace GrooveTelespaceMembers {
         /// Runs the finalization cleanup immediately and suppresses the later finalizer call.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            this.UnadviseAll();
             System.GC.SuppressFinalize(this);
         }
     }
