@@ -107,10 +107,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
+        ' now is Nothing until a status has been shown, and then there is nothing to act on.
+        If now Is Nothing Then Exit Sub
         TextBox1.Text = "RT @" + now.User.ScreenName + ": " + now.Text
     End Sub
 
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
+        If now Is Nothing Then Exit Sub
         TextBox1.Text = "@" + now.User.ScreenName
     End Sub
 
@@ -132,6 +135,7 @@ Partial Public Class Form1
         End Try
     End Sub
     Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label13.Click
+        If now Is Nothing Then Exit Sub
         ' This uses the Favorited flag cached in now, and turns it and the label text over after
         ' the call.
         If now.Favorited Then
@@ -157,6 +161,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label15.Click
+        If now Is Nothing Then Exit Sub
         ' If the user already follows the shown author (FriendsIDs), the name typed in TextBox1 is
         ' followed; otherwise the shown author.
         If api.FriendsIDs.Contains(now.User.ID) Then
@@ -290,6 +295,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub FollowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FollowToolStripMenuItem.Click
+        If now Is Nothing Then Exit Sub
         If Not api.FriendsIDs.Contains(now.User.ID) Then
             api.Follow(now.User.ID)
         Else
@@ -300,6 +306,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub BlockToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BlockToolStripMenuItem.Click
+        If now Is Nothing Then Exit Sub
         If Not api.BlockedIDs.Contains(now.User.ID) Then
             api.BlockUser(now.User.ID)
         Else

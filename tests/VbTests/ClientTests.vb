@@ -172,6 +172,8 @@ Public Class ClientTests
         Assert.Equal("没有私信", form.ProfileLable.Text)
         ClickOn(form.Label11)
         Assert.Equal("没有推文", form.ProfileLable.Text)
+        ClickOn(form.Label15)
+        Assert.Equal("没有推文", form.ProfileLable.Text)
     End Sub
 
     <Fact>

@@ -14,12 +14,13 @@ Namespace My
 
         ' Mono saves a setting that was only read, never set, as an empty value; setting each one
         ' to its own value before saving makes it save the value. The password is kept in the
-        ' settings for the session, and saved only when it is to be remembered.
+        ' settings for the session, and saved only when it is to be remembered or to sign in
+        ' automatically.
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             For Each value As Global.System.Configuration.SettingsPropertyValue In PropertyValues
                 value.PropertyValue = value.PropertyValue
             Next
-            If Not Rememberpassword Then pw = ""
+            If Not (Rememberpassword Or Autologin) Then pw = ""
         End Sub
 
         Public Shared ReadOnly Property [Default]() As MySettings
