@@ -14,13 +14,11 @@ namespace GrooveToolContainer
 
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pConnectionPoint = null;
-            System.Guid tmpguid = new System.Guid(new byte[]{(byte)177, (byte)175, (byte)79, (byte)216, (byte)233, (byte)47, (byte)212, (byte)17, (byte)129, (byte)182, (byte)0, (byte)80, (byte)218, (byte)185, (byte)82, (byte)21});
+            System.Guid tmpguid = typeof(DGrooveToolContainerListener).GUID;
             
             // FindConnectionPoint in ComTypes returns void, so a failed HRESULT arrives as an
             // exception and add fails before any sink is advised.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpguid, out pConnectionPoint);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint) pConnectionPoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref tmpguid, out m_ConnectionPoint);
 
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
@@ -116,11 +114,9 @@ namespace GrooveToolContainer
 
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pConnectionPoint = null;
-            System.Guid tmpguid = new System.Guid(new byte[]{(byte)146, (byte)220, (byte)76, (byte)158, (byte)177, (byte)45, (byte)212, (byte)17, (byte)129, (byte)182, (byte)0, (byte)80, (byte)218, (byte)185, (byte)82, (byte)21});
+            System.Guid tmpguid = typeof(IGrooveToolContainerListener).GUID;
             
-            m_ConnectionPointContainer.FindConnectionPoint(ref tmpguid, out pConnectionPoint);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint) pConnectionPoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref tmpguid, out m_ConnectionPoint);
 
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }

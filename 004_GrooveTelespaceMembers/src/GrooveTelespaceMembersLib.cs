@@ -40,23 +40,7 @@ namespace GrooveTelespaceMembers {
                 // This identifier selects which outgoing interface of the container gets
                 // connected. The provider below uses its own identifier, so each provider reaches
                 // a different connection point.
-                System.Guid guid = new System.Guid(new byte[] {
-                            50,
-                            104,
-                            16,
-                            113,
-                            85,
-                            20,
-                            212,
-                            17,
-                            129,
-                            140,
-                            0,
-                            80,
-                            218,
-                            95,
-                            8,
-                            41});
+                System.Guid guid = typeof(IGrooveTelespaceMembersListener).GUID;
                 // This is a ComTypes interface, so a failing HRESULT, such as the container not
                 // offering this interface, comes back as an exception rather than a return code.
                 this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out pCP);
@@ -109,8 +93,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         IGrooveTelespaceMembersListener_SinkHelper eventSink = ((IGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberAddedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberAddedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberAddedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberAddedDelegate, handler))) {
                             // The sink leaves the list before Unadvise runs. If Unadvise throws,
                             // the list no longer holds the sink, and the exception propagates once
                             // the lock is released.
@@ -175,8 +158,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         IGrooveTelespaceMembersListener_SinkHelper eventSink = ((IGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberContactChangedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberContactChangedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberContactChangedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberContactChangedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             // Count taken before removal: above 1 keeps the connection, exactly 1
@@ -229,8 +211,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         IGrooveTelespaceMembersListener_SinkHelper eventSink = ((IGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberMarkedAsDeletedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberMarkedAsDeletedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberMarkedAsDeletedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberMarkedAsDeletedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             // Breaking here keeps the connection while other sinks, of any event
@@ -283,8 +264,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         IGrooveTelespaceMembersListener_SinkHelper eventSink = ((IGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberUnmarkedAsDeletedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberUnmarkedAsDeletedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberUnmarkedAsDeletedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberUnmarkedAsDeletedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             // Above 1 before removal means at least one sink is still advised on
@@ -337,8 +317,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         IGrooveTelespaceMembersListener_SinkHelper eventSink = ((IGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberDeletedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberDeletedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberDeletedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberDeletedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             // Only the removal of the very last sink reaches the release below.
@@ -445,23 +424,7 @@ namespace GrooveTelespaceMembers {
             try {
                 // Selects this provider's outgoing interface on the container. It differs from the
                 // identifier used by the provider above.
-                System.Guid guid = new System.Guid(new byte[] {
-                            49,
-                            104,
-                            16,
-                            113,
-                            85,
-                            20,
-                            212,
-                            17,
-                            129,
-                            140,
-                            0,
-                            80,
-                            218,
-                            95,
-                            8,
-                            41});
+                System.Guid guid = typeof(DGrooveTelespaceMembersListener).GUID;
                 this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out pCP);
             }
             finally {
@@ -505,8 +468,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         DGrooveTelespaceMembersListener_SinkHelper eventSink = ((DGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberAddedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberAddedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberAddedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberAddedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             // Count before removal. Only when it was 1 is the connection point
@@ -560,8 +522,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         DGrooveTelespaceMembersListener_SinkHelper eventSink = ((DGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberContactChangedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberContactChangedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberContactChangedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberContactChangedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             if ((eventSinkCount > 1)) {
@@ -611,8 +572,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         DGrooveTelespaceMembersListener_SinkHelper eventSink = ((DGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberMarkedAsDeletedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberMarkedAsDeletedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberMarkedAsDeletedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberMarkedAsDeletedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             if ((eventSinkCount > 1)) {
@@ -663,8 +623,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         DGrooveTelespaceMembersListener_SinkHelper eventSink = ((DGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberUnmarkedAsDeletedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberUnmarkedAsDeletedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberUnmarkedAsDeletedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberUnmarkedAsDeletedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             if ((eventSinkCount > 1)) {
@@ -715,8 +674,7 @@ namespace GrooveTelespaceMembers {
                     for (int index = 0; (index < eventSinkCount); index = (index + 1)) {
                         DGrooveTelespaceMembersListener_SinkHelper eventSink = ((DGrooveTelespaceMembersListener_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSink.m_OnMemberDeletedDelegate != null) 
-                                    && ((Equals(eventSink.m_OnMemberDeletedDelegate, handler) == true) 
-                                    && (Equals(eventSink.m_OnMemberDeletedDelegate, handler) == true)))) {
+                                    && Equals(eventSink.m_OnMemberDeletedDelegate, handler))) {
                             this.m_aEventSinkHelpers.RemoveAt(index);
                             this.m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
                             if ((eventSinkCount > 1)) {
