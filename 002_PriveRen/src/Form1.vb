@@ -260,12 +260,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim a, b As String
-        a = My.Settings("un")
-        b = My.Settings("pw")
         ' Posting goes through twitter, not api, with the credentials read from the settings.
-        twitter.username = a
-        twitter.password = b
+        twitter.username = My.Settings("un")
+        twitter.password = My.Settings("pw")
         twitter.PostStatus(TextBox1.Text)
         ProfileLable.Text = getrec("TweetSucc")
     End Sub
@@ -373,7 +370,6 @@ Partial Public Class Form1
         ' The culture has to change before ApplyResource, because the resources are read for
         ' CurrentUICulture. The combo text must be a valid culture name, or CultureInfo throws.
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(ComboBox1.Text)
-        Dim resources As New System.Resources.ResourceManager(GetType(Form1))
         ApplyResource()
     End Sub
 

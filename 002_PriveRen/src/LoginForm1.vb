@@ -48,7 +48,6 @@ Public Class LoginForm1
 
     Private Sub LoginForm1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(My.Settings.Language)
-        Dim rm As New System.Resources.ResourceManager(GetType(LoginForm1))
         ApplyResource()
         UsernameTextBox.Text = My.Settings.un
         If My.Settings.Autologin = True Then
@@ -76,14 +75,12 @@ Public Class LoginForm1
 
     Private Sub UsernameLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UsernameLabel.Click
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("zh-CN")
-        Dim rm As New System.Resources.ResourceManager(GetType(LoginForm1))
         ApplyResource()
 
     End Sub
 
     Private Sub PasswordLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasswordLabel.Click
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en-US")
-        Dim rm As New System.Resources.ResourceManager(GetType(LoginForm1))
         ApplyResource()
     End Sub
 End Class
