@@ -8,7 +8,7 @@ Namespace Aero
             Public m_Left As Integer
             Public m_Right As Integer
             Public m_Top As Integer
-            Public m_Button As Integer
+            Public m_Bottom As Integer
         End Structure
 
         <System.Runtime.InteropServices.DllImport("dwmapi.dll")>

@@ -5,7 +5,7 @@ Imports VistaControls.Dwm
 
 Public Class Form3
     ''' <summary>
-    ''' The 100-pixel top margin must match the height painted black in Form3_Paint.
+    ''' The 100-pixel top margin is the height painted black in Form3_Paint.
     ''' </summary>
     Dim pMargins As New Margins() With {.Top = 100}
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -112,7 +112,7 @@ A:      TaskDialog.Show("同志，我们这里不太欢迎其他字符……", "
             DwmIsCompositionEnabled(isRun)
             If isRun = True Then
                 ' Black drawn in the glass area shows as glass.
-                e.Graphics.FillRectangle(Brushes.Black, New Rectangle(0, 0, Me.Width, 100))
+                e.Graphics.FillRectangle(Brushes.Black, New Rectangle(0, 0, Me.Width, pMargins.Top))
             End If
         End If
     End Sub

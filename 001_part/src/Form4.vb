@@ -755,7 +755,7 @@ Public Class Form4
 
     ''' <summary>
     ''' The top 80 client pixels become glass. The tab control starts at y = 84, just below that
-    ''' band. Form4_Paint uses the same 80, so both must change together.
+    ''' band, which Form4_Paint paints.
     ''' </summary>
     Private pMargins As New Margins With {.Top = 80}
     Private Sub Form4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -797,9 +797,8 @@ Public Class Form4
             DwmIsCompositionEnabled(bResult)
             If (bResult) Then
                 ' Under DWM glass, black pixels show as transparent glass. Without this fill the
-                ' normal form background would cover the glass band. The height 80 must equal
-                ' pMargins.Top.
-                e.Graphics.FillRectangle(Brushes.Black, New Rectangle(0, 0, Me.Width, 80))
+                ' normal form background would cover the glass band.
+                e.Graphics.FillRectangle(Brushes.Black, New Rectangle(0, 0, Me.Width, pMargins.Top))
             End If
         End If
     End Sub

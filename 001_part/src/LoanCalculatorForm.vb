@@ -1,7 +1,7 @@
 Imports VistaControls.TaskDialog
 
 Public Class LoanCalculatorForm
-    Private xx As Date
+    Private PayDate As Date
     Private MonCount As Integer
     Private LiLv As Double
     Private douMonery As Double
@@ -26,7 +26,7 @@ Public Class LoanCalculatorForm
 
     End Sub
    
-    Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LoanCalculatorForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With ListView1
             .View = View.Details
             .Columns.Add("序列")
@@ -66,7 +66,7 @@ Public Class LoanCalculatorForm
     End Sub
 
     ''' <summary>
-    ''' Equal-installment schedule. It reads MonCount, LiLv, douMonery and xx as set by
+    ''' Equal-installment schedule. It reads MonCount, LiLv, douMonery and PayDate as set by
     ''' Button1_Click.
     ''' </summary>
     Private Sub 等额本息()
@@ -83,11 +83,11 @@ Public Class LoanCalculatorForm
                 '金额累加
                 HJLeiJi += MonthMonery : SumYueBenJin += MonthBenJin : SumyueLiLv += MonthLiLv : QianYue = douMonery - SumYueBenJin
                 '计算日期
-                xx = DateAdd(DateInterval.Month, 1, xx)
+                PayDate = DateAdd(DateInterval.Month, 1, PayDate)
 
                 '开始添加
                 MonthBill.Text = ii
-                MonthBill.SubItems.Add(xx)
+                MonthBill.SubItems.Add(PayDate)
                 ' Rounding is for display only. The running totals keep full precision, so the
                 ' rounded columns may not add up exactly.
                 MonthBill.SubItems.Add(Math.Round(MonthBenJin, 2))
@@ -119,11 +119,11 @@ Public Class LoanCalculatorForm
                 '金额累加
                 HJLeiJi += MonthMonery : SumYueBenJin += MonthBenJin : SumyueLiLv += MonthLiLv : QianYue = douMonery - SumYueBenJin
                 '计算日期
-                xx = DateAdd(DateInterval.Month, 1, xx)
+                PayDate = DateAdd(DateInterval.Month, 1, PayDate)
 
                 '开始添加
                 MonthBill.Text = ii
-                MonthBill.SubItems.Add(xx)
+                MonthBill.SubItems.Add(PayDate)
                 MonthBill.SubItems.Add(Math.Round(MonthBenJin, 2))
                 MonthBill.SubItems.Add(Math.Round(MonthLiLv, 2))
                 MonthBill.SubItems.Add(Math.Round(MonthMonery, 2))
@@ -157,11 +157,11 @@ Public Class LoanCalculatorForm
         End If
 
         Try
-            xx = StartDatePicker.Value
+            PayDate = StartDatePicker.Value
             ' Payments fall on the 15th. Each loop adds a month before writing a row, so the first
-            ' row is the month after the start. Both schedules move xx forward, so it must be
+            ' row is the month after the start. Both schedules move PayDate forward, so it must be
             ' reset here on every run.
-            xx = DateSerial(Year(xx), Month(xx), 15)
+            PayDate = DateSerial(Year(PayDate), Month(PayDate), 15)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -181,12 +181,10 @@ Public Class LoanCalculatorForm
         ListView1.Items.Clear()
 
         Dim myButton(1) As CustomButton
-        Dim CustomButtons() As CustomButton
         myButton(0) = New CustomButton(101, "选择类型""等额本金""" & vbLf & "将按照等额本金方法计算")
         myButton(1) = New CustomButton(100, "选择类型""等额本息""" & vbLf & "将按照等额本息方法计算")
-        CustomButtons = myButton
         Dim taskDialogOptions As TaskDialog = New TaskDialog("请选择贷款类型！", "错误提示", "选择""等额本息""或""等额本息""", TaskDialogButton.OK, TaskDialogIcon.ShieldBlue)
-        taskDialogOptions.CustomButtons = CustomButtons
+        taskDialogOptions.CustomButtons = myButton
         taskDialogOptions.UseCommandLinks = True
 
         Select Case LoanTypeComboBox.SelectedIndex
@@ -248,7 +246,7 @@ Public Class LoanCalculatorForm
         If Environment.OSVersion.Version.Major >= 6 Then
             Dim g As Graphics = e.Graphics
             Using borderBrush As New SolidBrush(SystemColors.Control)
-                g.FillRectangle(borderBrush, pMargins.m_Left, pMargins.m_Top, ClientRectangle.Width - pMargins.m_Left - pMargins.m_Right, ClientRectangle.Height - pMargins.m_Top - pMargins.m_Button)
+                g.FillRectangle(borderBrush, pMargins.m_Left, pMargins.m_Top, ClientRectangle.Width - pMargins.m_Left - pMargins.m_Right, ClientRectangle.Height - pMargins.m_Top - pMargins.m_Bottom)
             End Using
         End If
     End Sub

@@ -121,7 +121,6 @@ Public Class MDIParent1
         Const clsName As String = "clsF"
         Const funName As String = "funCal"
         Dim sb As New System.Text.StringBuilder
-        Dim argsV As String()
         sb.Append("public   class   " & clsName & vbCrLf)
         sb.Append("         public  function " & funName & "() as object" & vbCrLf)
         sb.Append("                 return   " & expression & vbCrLf)
@@ -138,13 +137,12 @@ Public Class MDIParent1
         Dim obj As Object = myAssembly.CreateInstance(clsName)
         Dim tp As Type = obj.GetType
         Dim mif As System.Reflection.MethodInfo = tp.GetMethod(funName)
-        argsV = Nothing
-        m_Value = mif.Invoke(obj, argsV)
+        m_Value = mif.Invoke(obj, Nothing)
 
         GC.Collect()
         Return m_Value
     End Function
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cacstright.Click
+    Private Sub cacstright_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cacstright.Click
         cacbox.Text += " = " + CStr(Calculate(cacbox.Text))
         cacbox.Focus()
         cacbox.SelectAll()
