@@ -549,12 +549,12 @@ L1:
 
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim col As Boolean = False
+        Dim CompositionEnabled As Boolean = False
         ' This check is required because calling dwmapi.dll before version 6 would fail to load
         ' the library.
         If Environment.OSVersion.Version.Major >= 6 Then '6 = Vista
-            DwmIsCompositionEnabled(col)
-            If col Then
+            DwmIsCompositionEnabled(CompositionEnabled)
+            If CompositionEnabled Then
                 VistaControls.Dwm.DwmManager.EnableGlassFrame(Me, New VistaControls.Dwm.Margins(0, 0, 120, 0))
                 DwmExtendFrameIntoClientArea(Me.Handle, pMargins)
                 ' Pixels painted in BackColor become transparent. Only the area Form1_Paint leaves

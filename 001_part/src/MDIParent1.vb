@@ -220,7 +220,7 @@ Public Class MDIParent1
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Form4.Show()
     End Sub
-    Dim jumpia As JumpList = JumpList.CreateJumpList()
+    Dim taskbarJumpList As JumpList = JumpList.CreateJumpList()
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If Not TaskbarManager.IsPlatformSupported Then
         Else
