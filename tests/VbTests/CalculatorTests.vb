@@ -1,6 +1,6 @@
 Imports Microsoft.WindowsAPICodePack.Taskbar
 
-' The calculator's jobs, through its forms as MDIParent1 joins them.
+' What the calculator does, through its forms as MDIParent1 opens them.
 Public Class CalculatorTests
     Implements IDisposable
 

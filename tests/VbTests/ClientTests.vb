@@ -1,4 +1,4 @@
-' The Twitter client's jobs, through LoginForm1 and Form1 as the program joins them, on a service
+' What the Twitter client does, through LoginForm1 and Form1 as the program opens them, on a service
 ' store in a temporary folder.
 Public Class ClientTests
     Implements IDisposable
