@@ -436,7 +436,7 @@ Public Class Form1
             Case 2
                 ' Math.Abs lets either date come first. DateDiff counts unit boundaries crossed,
                 ' so 31 January to 1 February is one month.
-                DifferenceBox.Text = Math.Abs(DateDiff(DateInterval.Day, StartDatePicker.Value, EndDatePicker.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1))
+                DifferenceBox.Text = Math.Abs(DateDiff(DateInterval.Day, StartDatePicker.Value.Date, EndDatePicker.Value.Date, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1))
             Case 3
                 DifferenceBox.Text = Math.Abs(DateDiff(DateInterval.Month, StartDatePicker.Value, EndDatePicker.Value, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1))
             Case 1

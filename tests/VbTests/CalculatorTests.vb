@@ -112,6 +112,11 @@ Public Class CalculatorTests
         Answering(Sub() form.Button1.PerformClick(), "选择单位""周""")
         Assert.Equal(4, form.DiffUnitCombo.SelectedIndex)
         Assert.Equal("4", form.DifferenceBox.Text)
+        form.StartDatePicker.Value = #12/15/2026 10:00:01 AM#
+        form.EndDatePicker.Value = #12/15/2027 10:00:00 AM#
+        form.DiffUnitCombo.SelectedIndex = 2
+        form.Button1.PerformClick()
+        Assert.Equal("365", form.DifferenceBox.Text)
     End Sub
 
     <Fact>
